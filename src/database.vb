@@ -3,6 +3,8 @@ Imports System.Data.SQLite
 Module database
     Public CN As New OleDbConnection
     Public SystemDataBase As String = "data.mdb"
+    Public CNLite As New SQLiteConnection
+    Public LiteDataBase As String = "activate.db"
     Public setYear As Int32 = 2015
     Public setMonth As Int32 = 3
     Public setMaxDate As Int32 = 25
@@ -131,8 +133,8 @@ Module database
             Dim cm As New SQLiteCommand("INSERT INTO tblactivate(installDate,systemcode,lastDate,elpsDays) VALUES('" & Now.ToShortDateString & "','notactive','" & Now.ToShortDateString & "','1')", CNLite)
             cm.ExecuteNonQuery()
             cm.Dispose()
-            frmTrial.ShowDialog()
             frmTrial.lblNum.Text = "Welcome trial"
+            frmTrial.ShowDialog()
         End If
 
         sq.Dispose()
@@ -159,6 +161,26 @@ Module database
             CN.Close()
         End If
         CN.Dispose()
+    End Sub
+    ''' <summary>
+    ''' Each call replaces CNLite with a new connection to the trial database, so every
+    ''' loadLiteDatabase needs its own closeLiteDatabase.
+    ''' </summary>
+    Public Sub loadLiteDatabase()
+        Dim conStr As String = String.Format("Data Source={0};Version=3;", LiteDataBase)
+        CNLite = New SQLiteConnection(conStr)
+        If CNLite.State = ConnectionState.Closed Then
+            CNLite.Open()
+        End If
+    End Sub
+    ''' <summary>
+    ''' Disposes CNLite; loadLiteDatabase must run again before the next query.
+    ''' </summary>
+    Public Sub closeLiteDatabase()
+        If CNLite.State = ConnectionState.Open Then
+            CNLite.Close()
+        End If
+        CNLite.Dispose()
     End Sub
     Public Sub deleterow(ByVal tagid As Integer)
         Dim msg1 As String = "Do you want to delete selected data?"
