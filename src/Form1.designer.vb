@@ -161,6 +161,8 @@
         '
         Me.dgv.AllowUserToAddRows = False
         Me.dgv.AllowUserToDeleteRows = False
+        Me.dgv.DefaultCellStyle.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
+        Me.dgv.RowTemplate.DefaultCellStyle = Me.dgv.DefaultCellStyle
         Me.dgv.Location = New System.Drawing.Point(12, 45)
         Me.dgv.Name = "dgv"
         Me.dgv.RowHeadersWidth = 80
@@ -171,6 +173,8 @@
         '
         Me.dgv2.AllowUserToAddRows = False
         Me.dgv2.AllowUserToDeleteRows = False
+        Me.dgv2.DefaultCellStyle.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
+        Me.dgv2.RowTemplate.DefaultCellStyle = Me.dgv2.DefaultCellStyle
         Me.dgv2.Location = New System.Drawing.Point(12, 285)
         Me.dgv2.Name = "dgv2"
         Me.dgv2.ReadOnly = True

@@ -26,6 +26,11 @@ Public Class Form1
     ''' </summary>
     Public Sub reloadall()
         ReadData(dgv, dgv2)
+        ' Under Mono a column takes no font or colour from its grid, and PrintDGV prints the headers
+        ' with the column's own.
+        For Each col As DataGridViewColumn In dgv.Columns
+            col.DefaultCellStyle = dgv.DefaultCellStyle
+        Next
         Chart1.Series(0).Points.Clear()
         Chart2.Series(0).Points.Clear()
         For j As Int32 = 0 To dgv2.Columns.Count - 1

@@ -65,12 +65,23 @@ Public Class PrintDGV
         ' Both dialogs share PrintDoc, so a printer picked through the toolbar button goes into
         ' PrintDoc's printer settings.
         pdd.Document = PrintDoc
-        ' The cast throws if the preview dialog's second control is not a ToolStrip.
-        CType(PPVw.Controls(1), ToolStrip).Items.Add(PDB)
+        ' The Select Printer button goes into the dialog's ToolStrip; a dialog that has none (Mono's
+        ' holds a ToolBar) is given one.
+        Dim PTS As ToolStrip = PPVw.Controls.OfType(Of ToolStrip)().FirstOrDefault()
+        If PTS Is Nothing Then
+            PTS = New ToolStrip
+            PPVw.Controls.Add(PTS)
+            ' Mono's own Print button (the first of its ToolBar) prints nothing; here it ends the
+            ' preview with OK, so the document is printed below.
+            AddHandler PPVw.Controls.OfType(Of ToolBar)().First().ButtonClick, Sub(s, ev) If ev.Button Is CType(s, ToolBar).Buttons(0) Then PPVw.DialogResult = Windows.Forms.DialogResult.OK
+        End If
+        PTS.Items.Add(PDB)
         PPVw.ShowIcon = False
         ' Only an OK result sends the document to the printer; any other result returns without
         ' printing.
         If PPVw.ShowDialog <> Windows.Forms.DialogResult.OK Then Return
+        ' Mono's preview leaves its own controller on the document, which would only preview again.
+        PrintDoc.PrintController = New StandardPrintController
         PrintDoc.Print()
     End Sub
     ''' <summary>
