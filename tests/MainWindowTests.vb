@@ -4,34 +4,18 @@
 Public Class MainWindowTests
     Inherits SpcTest
 
-    ''' <summary>
-    ''' Runs a job while frmAE is open as a dialog from Add New, then closes it.
-    ''' </summary>
-    Private Sub WithEntryWindow(ByVal main As Form1, ByVal job As Action(Of frmAE))
-        Dim watcher As New Timer With {.Interval = 100}
-        AddHandler watcher.Tick, Sub()
-                                     Dim entry As frmAE = Application.OpenForms.OfType(Of frmAE)().FirstOrDefault()
-                                     If entry Is Nothing Then Return
-                                     watcher.Dispose()
-                                     job(entry)
-                                     entry.Close()
-                                 End Sub
-        watcher.Start()
-        main.btnAdd.PerformClick()
-    End Sub
-
     <Fact>
     Public Sub AddNewStoresTheEntryAndReloads()
         setMaxDate = 28
         Dim main As Form1 = StartMain()
         Dim cleared As Boolean
-        WithEntryWindow(main, Sub(entry)
-                                  For n As Integer = 1 To 28
-                                      entry.Controls("txt" & n).Text = n & ".5"
-                                  Next
-                                  entry.butNew.PerformClick()
-                                  cleared = entry.Controls.OfType(Of TextBox)().All(Function(t) t.Text = "")
-                              End Sub)
+        WhileOpen(Of frmAE)(main.btnAdd, Sub(entry)
+                                             For n As Integer = 1 To 28
+                                                 entry.Controls("txt" & n).Text = n & ".5"
+                                             Next
+                                             entry.butNew.PerformClick()
+                                             cleared = entry.Controls.OfType(Of TextBox)().All(Function(t) t.Text = "")
+                                         End Sub)
         Dim row As DataRow = Sql(SystemDataBase, "SELECT * FROM tblShift").Rows.Cast(Of DataRow).Single()
         Assert.Equal("1.5", row("shift1"))
         Assert.Equal("28.5", row("shift28"))
@@ -103,11 +87,11 @@ Public Class MainWindowTests
             Assert.Equal({"Simpan", "Hapus", "Tahun"}, {main.btnSave.Text, main.btnDelete.Text, main.lblYear.Text})
             Assert.Equal("1 Maret", main.dgv.Columns(0).HeaderText)
             Dim captions As String() = Nothing
-            WithEntryWindow(main, Sub(entry) captions = {entry.Text, entry.btnCancel.Text, entry.lbl21.Text})
+            WhileOpen(Of frmAE)(main.btnAdd, Sub(entry) captions = {entry.Text, entry.btnCancel.Text, entry.lbl21.Text})
             Assert.Equal({"Tambah Baru", "Batal", "Tgl 21 :"}, captions)
             main.cboLang.SelectedItem = "English"
             Assert.Equal({"Save", "1st"}, {main.btnSave.Text, main.dgv.Columns(0).HeaderText})
-            WithEntryWindow(main, Sub(entry) captions = {entry.Text, entry.btnCancel.Text, entry.lbl21.Text})
+            WhileOpen(Of frmAE)(main.btnAdd, Sub(entry) captions = {entry.Text, entry.btnCancel.Text, entry.lbl21.Text})
             Assert.Equal({"Add New", "Cancel", "21st :"}, captions)
         Finally
             Settings.cLang = "English"

@@ -12,22 +12,12 @@ Public Class PrintTests
         AddShift(2015, 3, "5", "2", "5")
         Dim main As Form1 = StartMain()
         Dim pages As PreviewPageInfo() = Nothing
-        Dim watcher As New Timer With {.Interval = 100}
-        AddHandler watcher.Tick, Sub()
-                                     Dim preview As PrintPreviewDialog = Application.OpenForms.OfType(Of PrintPreviewDialog)().FirstOrDefault()
-                                     If preview Is Nothing Then Return
-                                     watcher.Dispose()
-                                     Try
-                                         Dim controller As New PreviewPrintController
-                                         preview.Document.PrintController = controller
-                                         preview.Document.Print()
-                                         pages = controller.GetPreviewPageInfo()
-                                     Finally
-                                         preview.Close()
-                                     End Try
-                                 End Sub
-        watcher.Start()
-        main.btnPrint.PerformClick()
+        WhileOpen(Of PrintPreviewDialog)(main.btnPrint, Sub(preview)
+                                                             Dim controller As New PreviewPrintController
+                                                             preview.Document.PrintController = controller
+                                                             preview.Document.Print()
+                                                             pages = controller.GetPreviewPageInfo()
+                                                         End Sub)
         Dim page As Bitmap = Assert.Single(pages).Image
         ' The row headers are dark grey boxes in one column: a header and two shifts, then a header
         ' and the four summary rows.

@@ -77,6 +77,25 @@ Public MustInherit Class SpcTest
         Return Forms.Form1
     End Function
 
+    ''' <summary>
+    ''' Clicks a button that opens a dialog of type T, runs the job while it is open, then closes it.
+    ''' </summary>
+    Protected Sub WhileOpen(Of T As Form)(ByVal button As Button, ByVal job As Action(Of T))
+        Dim watcher As New Timer With {.Interval = 100}
+        AddHandler watcher.Tick, Sub()
+                                     Dim dialog As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                                     If dialog Is Nothing Then Return
+                                     watcher.Dispose()
+                                     Try
+                                         job(dialog)
+                                     Finally
+                                         dialog.Close()
+                                     End Try
+                                 End Sub
+        watcher.Start()
+        button.PerformClick()
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Clicker.Dispose()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
