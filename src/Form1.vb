@@ -47,9 +47,10 @@ Public Class Form1
             dgv2.Rows(0).Cells(j).Value = avg
             dgv2.Rows(1).Cells(j).Value = max
             dgv2.Rows(2).Cells(j).Value = min
-            dgv2.Rows(3).Cells(j).Value = max - min
+            Dim range As Double = Math.Round(max - min, 2)
+            dgv2.Rows(3).Cells(j).Value = range
             Chart1.Series(0).Points.AddXY(j + 1, avg)
-            Chart2.Series(0).Points.AddXY(j + 1, max - min)
+            Chart2.Series(0).Points.AddXY(j + 1, range)
         Next
         Chart1.Invalidate()
         Chart2.Invalidate()

@@ -77,10 +77,15 @@ Public Class PrintDGV
         End If
         PTS.Items.Add(PDB)
         PPVw.ShowIcon = False
+        ' Mono's preview leaves its own controller on the document, and a later preview that finds
+        ' it there sends its pages to the earlier one, while Print would only preview again.
+        PrintDoc.PrintController = New StandardPrintController
+        Dim Result As DialogResult = PPVw.ShowDialog
+        ' Disposing the closed dialog frees the Select Printer button for the next one.
+        PPVw.Dispose()
         ' Only an OK result sends the document to the printer; any other result returns without
         ' printing.
-        If PPVw.ShowDialog <> Windows.Forms.DialogResult.OK Then Return
-        ' Mono's preview leaves its own controller on the document, which would only preview again.
+        If Result <> Windows.Forms.DialogResult.OK Then Return
         PrintDoc.PrintController = New StandardPrintController
         PrintDoc.Print()
     End Sub
@@ -167,11 +172,7 @@ Public Class PrintDGV
                 Return
             End If
             If NewPage Then
-                ' The title sits above the top margin by its own height plus 13.
-                e.Graphics.DrawString(PrintTitle, New Font(dgv.Font, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Top - e.Graphics.MeasureString(PrintTitle, New Font(dgv.Font, FontStyle.Bold), e.MarginBounds.Width).Height - 13)
-                Dim s As String
-                s = Now.ToLongDateString + " " + Now.ToShortTimeString
-                e.Graphics.DrawString(s, New Font(dgv.Font, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left + (e.MarginBounds.Width - e.Graphics.MeasureString(s, New Font(dgv.Font, FontStyle.Bold), e.MarginBounds.Width).Width), e.MarginBounds.Top - e.Graphics.MeasureString(PrintTitle, New Font(New Font(dgv.Font, FontStyle.Bold), FontStyle.Bold), e.MarginBounds.Width).Height - 13)
+                DrawTitle(e)
                 ' This needs at least one printed column, or ColumnLefts(0) throws.
                 RowHead_x = ColumnLefts(0) - 60
                 RowHead_width = 60
@@ -220,6 +221,9 @@ Public Class PrintDGV
             If PageNo = 1 Then RowsPerPage += 1
         End While
 
+        ' A month with no shifts has no row to start the first table's page, so its title is drawn
+        ' here.
+        If dgv.Rows.Count = 0 Then DrawTitle(e)
         TopMargin += 10
         ' The second table starts 10 below the first with its own header row.
         RowPos = 0 : NewPage = True
@@ -327,11 +331,24 @@ Public Class PrintDGV
         DrawFooter(e, RowsPerPage)
         e.HasMorePages = False
     End Sub
+    ''' <summary>
+    ''' Draws the title at the left and the date and time at the right, above the top margin.
+    ''' </summary>
+    Private Shared Sub DrawTitle(ByVal e As PrintPageEventArgs)
+        ' The title sits above the top margin by its own height plus 13.
+        e.Graphics.DrawString(PrintTitle, New Font(dgv.Font, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Top - e.Graphics.MeasureString(PrintTitle, New Font(dgv.Font, FontStyle.Bold), e.MarginBounds.Width).Height - 13)
+        Dim s As String
+        s = Now.ToLongDateString + " " + Now.ToShortTimeString
+        e.Graphics.DrawString(s, New Font(dgv.Font, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left + (e.MarginBounds.Width - e.Graphics.MeasureString(s, New Font(dgv.Font, FontStyle.Bold), e.MarginBounds.Width).Width), e.MarginBounds.Top - e.Graphics.MeasureString(PrintTitle, New Font(New Font(dgv.Font, FontStyle.Bold), FontStyle.Bold), e.MarginBounds.Width).Height - 13)
+    End Sub
     Private Shared Sub DrawFooter(ByVal e As PrintPageEventArgs, ByVal RowsPerPage As Integer)
         Dim PageCount As Integer
         If PrintAllRows Then
-            ' With the new-row placeholder last, Count 26 gives a PageCount of 24.
-            If dgv.Rows(dgv.Rows.Count - 1).IsNewRow Then
+            ' With the new-row placeholder last, Count 26 gives a PageCount of 24. A grid with no
+            ' rows (a month with no shifts) has no last row to look at, and its report is one page.
+            If dgv.Rows.Count = 0 Then
+                PageCount = 1
+            ElseIf dgv.Rows(dgv.Rows.Count - 1).IsNewRow Then
                 PageCount = dgv.Rows.Count - 2
             Else
                 PageCount = dgv.Rows.Count - 1

@@ -6,32 +6,87 @@ Imports System.Drawing.Printing
 Public Class PrintTests
     Inherits SpcTest
 
-    <Fact>
-    Public Sub PreviewPageHoldsBothGridsAndBothCharts()
-        AddShift(2015, 3, "3", "4", "5")
-        AddShift(2015, 3, "5", "2", "5")
-        Dim main As Form1 = StartMain()
+    ''' <summary>
+    ''' Presses Print and lays the report out again while the preview is open.
+    ''' </summary>
+    Private Function PreviewPages(ByVal main As Form1) As PreviewPageInfo()
         Dim pages As PreviewPageInfo() = Nothing
+        Dim failure As Exception = Nothing
         WhileOpen(Of PrintPreviewDialog)(main.btnPrint, Sub(preview)
                                                              Dim controller As New PreviewPrintController
                                                              preview.Document.PrintController = controller
-                                                             preview.Document.Print()
+                                                             Try
+                                                                 preview.Document.Print()
+                                                             Catch ex As Exception
+                                                                 failure = ex
+                                                             End Try
                                                              pages = controller.GetPreviewPageInfo()
                                                          End Sub)
-        Dim page As Bitmap = Assert.Single(pages).Image
-        ' The row headers are dark grey boxes in one column: a header and two shifts, then a header
-        ' and the four summary rows.
+        Assert.Null(failure)
+        Return pages
+    End Function
+
+    ''' <summary>
+    ''' Counts the dark grey row header boxes down the page's row header column.
+    ''' </summary>
+    Private Shared Function RowHeaders(ByVal page As Bitmap) As Integer
         Dim runs As Integer = 0, inRun As Boolean = False
         For y As Integer = 0 To page.Height - 1
             Dim dark As Boolean = page.GetPixel(72, y).ToArgb() = Color.DarkGray.ToArgb()
             If dark AndAlso Not inRun Then runs += 1
             inRun = dark
         Next
-        Assert.Equal(3 + 5, runs)
-        ' Each chart draws its points in blue, one on each half of the page.
-        Dim blue = Function(x0 As Integer) Enumerable.Range(x0, page.Width \ 2).Any(
+        Return runs
+    End Function
+
+    ''' <summary>
+    ''' Tells whether a chart line (blue) is drawn on the half of the page that starts at x0.
+    ''' </summary>
+    Private Shared Function Blue(ByVal page As Bitmap, ByVal x0 As Integer) As Boolean
+        Return Enumerable.Range(x0, page.Width \ 2).Any(
             Function(x) Enumerable.Range(0, page.Height \ 4).Select(Function(i) page.GetPixel(x, i * 4)).Any(Function(c) c.B > 150 AndAlso c.R < 100))
-        Assert.True(blue(0))
-        Assert.True(blue(page.Width \ 2))
+    End Function
+
+    <Fact>
+    Public Sub PreviewPageHoldsBothGridsAndBothCharts()
+        AddShift(2015, 3, "3", "4", "5")
+        AddShift(2015, 3, "5", "2", "5")
+        Dim main As Form1 = StartMain()
+        Dim page As Bitmap = Assert.Single(PreviewPages(main)).Image
+        ' A header and two shifts, then a header and the four summary rows.
+        Assert.Equal(3 + 5, RowHeaders(page))
+        ' Each chart on its own half of the page.
+        Assert.True(Blue(page, 0))
+        Assert.True(Blue(page, page.Width \ 2))
+    End Sub
+
+    <Fact>
+    Public Sub EveryPrintShowsTheReportWithSelectPrinter()
+        AddShift(2015, 3, "3", "4", "5")
+        Dim main As Form1 = StartMain()
+        For n As Integer = 1 To 2
+            Dim shown As Bitmap = Nothing
+            Dim selectPrinter As Boolean
+            WhileOpen(Of PrintPreviewDialog)(main.btnPrint, Sub(preview)
+                                                                 Dim view As PrintPreviewControl = preview.PrintPreviewControl
+                                                                 shown = New Bitmap(view.Width, view.Height)
+                                                                 view.DrawToBitmap(shown, New Rectangle(Point.Empty, view.Size))
+                                                                 selectPrinter = preview.Controls.OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)).Single(Function(i) i.Text = "Select Printer").Visible
+                                                             End Sub)
+            ' The shown page holds the report's row headers.
+            Assert.True(Enumerable.Range(0, shown.Width).Any(Function(x) Enumerable.Range(0, shown.Height).Any(
+                Function(y) shown.GetPixel(x, y).ToArgb() = Color.DarkGray.ToArgb())), "preview " & n)
+            Assert.True(selectPrinter, "Select Printer " & n)
+        Next
+        Assert.Equal(0, Boxes)
+    End Sub
+
+    <Fact>
+    Public Sub MonthWithNoShiftsPrintsOnePage()
+        Dim main As Form1 = StartMain()
+        Dim page As Bitmap = Assert.Single(PreviewPages(main)).Image
+        ' Only the header and the four summary rows.
+        Assert.Equal(1 + 4, RowHeaders(page))
+        Assert.Equal(0, Boxes)
     End Sub
 End Class
