@@ -77,16 +77,15 @@ Public Class PrintDGV
         End If
         PTS.Items.Add(PDB)
         PPVw.ShowIcon = False
-        ' Mono's preview leaves its own controller on the document, and a later preview that finds
-        ' it there sends its pages to the earlier one, while Print would only preview again.
-        PrintDoc.PrintController = New StandardPrintController
         Dim Result As DialogResult = PPVw.ShowDialog
         ' Disposing the closed dialog frees the Select Printer button for the next one.
         PPVw.Dispose()
+        ' Mono's preview leaves its own controller on the document: Print would only preview again,
+        ' and the next preview would send its pages to this closed one.
+        PrintDoc.PrintController = New StandardPrintController
         ' Only an OK result sends the document to the printer; any other result returns without
         ' printing.
         If Result <> Windows.Forms.DialogResult.OK Then Return
-        PrintDoc.PrintController = New StandardPrintController
         PrintDoc.Print()
     End Sub
     ''' <summary>
