@@ -344,8 +344,8 @@ Public Class PrintDGV
         Dim PageCount As Integer
         If PrintAllRows Then
             ' With the new-row placeholder last, Count 26 gives a PageCount of 24. A grid with no
-            ' rows (a month with no shifts) has no last row to look at, and its report is one page.
-            If dgv.Rows.Count = 0 Then
+            ' rows has no last row to look at, and one row would count no page: a month with no shifts or one prints one page.
+            If dgv.Rows.Count <= 1 Then
                 PageCount = 1
             ElseIf dgv.Rows(dgv.Rows.Count - 1).IsNewRow Then
                 PageCount = dgv.Rows.Count - 2
