@@ -19,7 +19,7 @@ Public Class PrintDGV
     Private Shared CellButton As Button
     Private Shared CellCheckBox As CheckBox
     Private Shared CellComboBox As ComboBox
-    Private Shared TotalWidth, RowPos As Short
+    Private Shared TotalWidth, RowPos, RowPos2 As Short
     Private Shared NewPage As Boolean
     Private Shared PageNo As Short
     Private Shared ColumnLefts As New ArrayList
@@ -117,7 +117,7 @@ Public Class PrintDGV
             ' OverflowException.
             TotalWidth += CShort(GridCol.Width)
         Next
-        PageNo = 1 : NewPage = True : RowPos = 0
+        PageNo = 1 : NewPage = True : RowPos = 0 : RowPos2 = 0
     End Sub
 
     Private Shared WithEvents PDB As New ToolStripButton("Select Printer")
@@ -207,8 +207,7 @@ Public Class PrintDGV
                 ' Only text and link columns get their value drawn; other column types print as an
                 ' empty bordered box.
                 If ColumnTypes(CellCount) Is GetType(DataGridViewTextBoxColumn) OrElse ColumnTypes(CellCount) Is GetType(DataGridViewLinkColumn) Then
-                    ' Value.ToString needs a non-Nothing cell value.
-                    e.Graphics.DrawString(GridCell.Value.ToString, GridCell.InheritedStyle.Font, New SolidBrush(GridCell.InheritedStyle.ForeColor), New RectangleF(ColumnLefts(CellCount), TopMargin, ColumnWidths(CellCount), CellHeight), StrFormat)
+                    e.Graphics.DrawString("" & GridCell.Value, GridCell.InheritedStyle.Font, New SolidBrush(GridCell.InheritedStyle.ForeColor), New RectangleF(ColumnLefts(CellCount), TopMargin, ColumnWidths(CellCount), CellHeight), StrFormat)
                 End If
                 e.Graphics.DrawRectangle(Pens.Black, New Rectangle(ColumnLefts(CellCount), TopMargin, ColumnWidths(CellCount), CellHeight))
                 CellCount += 1
@@ -224,12 +223,13 @@ Public Class PrintDGV
         ' here.
         If dgv.Rows.Count = 0 Then DrawTitle(e)
         TopMargin += 10
-        ' The second table starts 10 below the first with its own header row.
-        RowPos = 0 : NewPage = True
-        While RowPos <= dg2.Rows.Count - 1
-            Dim GridRow As DataGridViewRow = dg2.Rows(RowPos)
-            If GridRow.IsNewRow Then RowPos += 1 : Continue While
-            If Not PrintAllRows AndAlso Not GridRow.Selected Then RowPos += 1 : Continue While
+        ' The second table starts 10 below the first with its own header row. RowPos2 is Shared,
+        ' so a page that breaks inside it resumes there, after the whole first table.
+        NewPage = True
+        While RowPos2 <= dg2.Rows.Count - 1
+            Dim GridRow As DataGridViewRow = dg2.Rows(RowPos2)
+            If GridRow.IsNewRow Then RowPos2 += 1 : Continue While
+            If Not PrintAllRows AndAlso Not GridRow.Selected Then RowPos2 += 1 : Continue While
 
             CellHeight = CShort(GridRow.Height)
             If TopMargin + CellHeight >= e.MarginBounds.Height + e.MarginBounds.Top Then
@@ -248,13 +248,14 @@ Public Class PrintDGV
 
                 Dim ColCount As Short = 0
                 ' The second table's header reuses dgv's column filter, positions, widths and
-                ' fonts, and takes only the text from dg2.Columns at the same index.
+                ' fonts, and takes only the text from dg2's visible column at the same index.
                 For Each GridCol As DataGridViewColumn In dgv.Columns
                     If Not GridCol.Visible Then Continue For
                     If Not SelectedColumns.Contains(GridCol.HeaderText) Then Continue For
+                    If ColCount = AvailableColumns2.Count Then Exit For
                     e.Graphics.FillRectangle(New SolidBrush(Drawing.Color.LightGray), New Rectangle(ColumnLefts(ColCount), TopMargin, ColumnWidths(ColCount), HeaderHeight))
                     e.Graphics.DrawRectangle(Pens.Black, New Rectangle(ColumnLefts(ColCount), TopMargin, ColumnWidths(ColCount), HeaderHeight))
-                    e.Graphics.DrawString(dg2.Columns(ColCount).HeaderText, GridCol.InheritedStyle.Font, New SolidBrush(GridCol.InheritedStyle.ForeColor), New RectangleF(ColumnLefts(ColCount), TopMargin, ColumnWidths(ColCount), HeaderHeight), StrFormat)
+                    e.Graphics.DrawString(AvailableColumns2(ColCount), GridCol.InheritedStyle.Font, New SolidBrush(GridCol.InheritedStyle.ForeColor), New RectangleF(ColumnLefts(ColCount), TopMargin, ColumnWidths(ColCount), HeaderHeight), StrFormat)
                     ColCount += 1
                 Next
                 NewPage = False
@@ -262,10 +263,11 @@ Public Class PrintDGV
             End If
 
             Dim CellCount2 As Short = 0
-            ' Each dg2 cell is placed by its position in dgv's printed columns, so dg2 may have no
-            ' more cells per row than dgv has printed columns, or ColumnTypes(CellCount2) throws
-            ' ArgumentOutOfRangeException.
+            ' Each visible dg2 cell is placed by its position in dgv's printed columns; those past
+            ' dgv's last printed column are left out.
             For Each GridCell As DataGridViewCell In GridRow.Cells
+                If Not GridCell.OwningColumn.Visible Then Continue For
+                If CellCount2 = ColumnTypes.Count Then Exit For
                 If CellCount2 = 0 Then
                     e.Graphics.FillRectangle(New SolidBrush(Drawing.Color.DarkGray), New Rectangle(RowHead_x, TopMargin, RowHead_width, CellHeight))
                     e.Graphics.DrawRectangle(Pens.Black, New Rectangle(RowHead_x, TopMargin, RowHead_width, CellHeight))
@@ -273,13 +275,13 @@ Public Class PrintDGV
                     e.Graphics.DrawString(x, dg2.Rows(0).InheritedStyle.Font, New SolidBrush(dg2.Rows(0).InheritedStyle.ForeColor), New RectangleF(RowHead_x, TopMargin, RowHead_width, CellHeight), StrFormat)
                 End If
                 If ColumnTypes(CellCount2) Is GetType(DataGridViewTextBoxColumn) OrElse ColumnTypes(CellCount2) Is GetType(DataGridViewLinkColumn) Then
-                    e.Graphics.DrawString(GridCell.Value.ToString, GridCell.InheritedStyle.Font, New SolidBrush(GridCell.InheritedStyle.ForeColor), New RectangleF(ColumnLefts(CellCount2), TopMargin, ColumnWidths(CellCount2), CellHeight), StrFormat)
+                    e.Graphics.DrawString("" & GridCell.Value, GridCell.InheritedStyle.Font, New SolidBrush(GridCell.InheritedStyle.ForeColor), New RectangleF(ColumnLefts(CellCount2), TopMargin, ColumnWidths(CellCount2), CellHeight), StrFormat)
                 End If
                 e.Graphics.DrawRectangle(Pens.Black, New Rectangle(ColumnLefts(CellCount2), TopMargin, ColumnWidths(CellCount2), CellHeight))
                 CellCount2 += 1
             Next
             TopMargin += CellHeight
-            RowPos += 1
+            RowPos2 += 1
             If PageNo = 1 Then RowsPerPage += 1
         End While
 
@@ -287,7 +289,7 @@ Public Class PrintDGV
         ' charts 510 wide and 193 high.
         Dim Top As Integer = CInt(e.PageBounds.Width / 2) - 40
         Dim ChartHeight As Integer = CInt(e.PageBounds.Height / 3) - 90
-        Dim Cbounds As New Rectangle(e.MarginBounds.X, e.MarginBounds.Y, e.MarginBounds.Width, e.MarginBounds.Height)
+        Dim Cbounds As New Rectangle(e.MarginBounds.X, TopMargin + 20, e.MarginBounds.Width, e.MarginBounds.Height)
         Dim stream As New MemoryStream
         ' The chart is rendered to PNG at its on-screen size and then scaled into Conv when drawn.
         Chart1.SaveImage(stream, Imaging.ImageFormat.Png)
@@ -302,8 +304,16 @@ Public Class PrintDGV
         Cbounds.Height = CInt(Strsize.Height)
         Dim stf As New StringFormat()
         stf.Alignment = StringAlignment.Center
-        ' The first chart's title is centred across the margin width, with Cbounds cut to the text
-        ' height.
+        ' The first chart's title is centred across the margin width, 20 below the tables, with
+        ' Cbounds cut to the text height; both charts start under it.
+        Conv.Y = Cbounds.Bottom
+        ' Charts that would pass the bottom margin go to the next page, after the tables.
+        If Conv.Bottom >= e.MarginBounds.Bottom Then
+            ImageFromStream.Dispose() : stream.Dispose()
+            DrawFooter(e, RowsPerPage)
+            PageNo += 1 : e.HasMorePages = True
+            Return
+        End If
         e.Graphics.DrawString(Text, MyFont, Brushes.Black, Cbounds, stf)
 
         Dim newPos As New Rectangle(e.MarginBounds.X, Cbounds.Bottom, Chart1.Size.Width, Chart1.Size.Height)
@@ -317,11 +327,13 @@ Public Class PrintDGV
         Chart2.SaveImage(stream2, Imaging.ImageFormat.Png)
         Dim ImageFromStream2 As New Bitmap(stream2)
         ' The second chart starts 40 past the first chart's width, at x 550 for a 1100-wide page.
-        Dim Conv2 As New Rectangle(Top + 40, TopMargin + 20, Top, ChartHeight)
+        Dim Conv2 As New Rectangle(Top + 40, Cbounds.Bottom, Top, ChartHeight)
         Dim newPos2 As New Rectangle(Top + 40, Cbounds.Bottom, Top, ChartHeight)
         newPos2.Width = newPos2.Width * mult
         newPos2.Height = newPos2.Height * mult
         e.Graphics.DrawImage(ImageFromStream2, Conv2)
+        ImageFromStream.Dispose() : ImageFromStream2.Dispose()
+        stream.Dispose() : stream2.Dispose()
         ' With no rows counted on page 1 the footer is skipped, since RowsPerPage would be its
         ' divisor, and HasMorePages keeps its default of False.
         If RowsPerPage = 0 Then Exit Sub
@@ -343,14 +355,15 @@ Public Class PrintDGV
     Private Shared Sub DrawFooter(ByVal e As PrintPageEventArgs, ByVal RowsPerPage As Integer)
         Dim PageCount As Integer
         If PrintAllRows Then
-            ' With the new-row placeholder last, Count 26 gives a PageCount of 24. A grid with no
-            ' rows has no last row to look at, and one row would count no page: a month with no shifts or one prints one page.
+            ' With the new-row placeholder last, Count 26 gives a PageCount of 25. A grid with no
+            ' rows has no last row to look at, and one with only the placeholder would count no
+            ' row: a month with no shifts or one prints one page.
             If dgv.Rows.Count <= 1 Then
                 PageCount = 1
             ElseIf dgv.Rows(dgv.Rows.Count - 1).IsNewRow Then
-                PageCount = dgv.Rows.Count - 2
-            Else
                 PageCount = dgv.Rows.Count - 1
+            Else
+                PageCount = dgv.Rows.Count
             End If
         Else
             PageCount = dgv.SelectedRows.Count

@@ -58,6 +58,44 @@ Public Class PrintTests
         ' Each chart on its own half of the page.
         Assert.True(Blue(page, 0))
         Assert.True(Blue(page, page.Width \ 2))
+        ' The first chart's title stands between the tables and the charts: taking it away changes
+        ' nothing above the tables' end.
+        main.Chart1.Titles(0).Text = ""
+        Dim untitled As Bitmap = Assert.Single(PreviewPages(main)).Image
+        Dim tablesEnd As Integer = Enumerable.Range(0, page.Height).Last(Function(y) page.GetPixel(72, y).ToArgb() = Color.DarkGray.ToArgb())
+        Assert.True(Enumerable.Range(0, page.Width).All(Function(x) Enumerable.Range(100, tablesEnd - 100).All(Function(y) page.GetPixel(x, y) = untitled.GetPixel(x, y))))
+    End Sub
+
+    <Fact>
+    Public Sub LongMonthsBreakTheirPagesWithEachRowAndChartOnce()
+        For i As Integer = 1 To 24
+            AddShift(2015, 3, "3", "4", "5")
+        Next
+        For i As Integer = 1 To 7
+            AddShift(2015, 4, "3", "4", "5")
+        Next
+        Dim main As Form1 = StartMain()
+        ' March breaks inside the summary rows: the next page holds a header, the other three rows
+        ' and the charts.
+        Dim pages As PreviewPageInfo() = PreviewPages(main)
+        Assert.Equal({1 + 24 + 1 + 1, 1 + 3}, pages.Select(Function(p) RowHeaders(p.Image)))
+        Assert.True(Blue(pages(1).Image, 0) AndAlso Blue(pages(1).Image, pages(1).Image.Width \ 2))
+        ' April's tables fill most of the page, and the charts go to the next one.
+        main.cboMonth.SelectedIndex = 3
+        pages = PreviewPages(main)
+        Assert.Equal({1 + 7 + 1 + 4, 0}, pages.Select(Function(p) RowHeaders(p.Image)))
+        Assert.True(Blue(pages(1).Image, 0) AndAlso Blue(pages(1).Image, pages(1).Image.Width \ 2))
+    End Sub
+
+    <Fact>
+    Public Sub EmptyCellsAndHiddenDaysPrint()
+        AddShift(2015, 3, "3", "4", "5")
+        Dim main As Form1 = StartMain()
+        main.dgv.Rows(0).Cells(1).Value = Nothing
+        main.dgv.Columns(0).Visible = False
+        main.dgv2.Columns(0).Visible = False
+        Dim page As Bitmap = Assert.Single(PreviewPages(main)).Image
+        Assert.Equal(1 + 1 + 1 + 4, RowHeaders(page))
     End Sub
 
     <Fact>
