@@ -32,7 +32,6 @@ Public Class PrintDGV
     Private Shared RowHead_height As Short = 0
     Private Shared SelectedColumns2 As New List(Of String)
     Private Shared AvailableColumns2 As New List(Of String)
-    Private Shared newPos_y As Integer = 180
     Public Shared dg2 As DataGridView
     Private Shared Chart1 As Chart
     Private Shared Chart2 As Chart
@@ -122,7 +121,7 @@ Public Class PrintDGV
 
     Private Shared WithEvents PDB As New ToolStripButton("Select Printer")
     Private Shared pdd As New PrintDialog
-    Private Shared Sub PDB_Click1(sender As Object, e As EventArgs) Handles PDB.Click
+    Private Shared Sub PDB_Click(sender As Object, e As EventArgs) Handles PDB.Click
         pdd.ShowDialog()
     End Sub
     Private Shared Sub PrintDoc_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDoc.PrintPage
@@ -285,53 +284,44 @@ Public Class PrintDGV
             If PageNo = 1 Then RowsPerPage += 1
         End While
 
-        ' Top is used as the width of each chart; a landscape page 1100 wide and 850 high gives
-        ' charts 510 wide and 193 high.
-        Dim Top As Integer = CInt(e.PageBounds.Width / 2) - 40
+        ' A landscape page 1100 wide and 850 high gives charts 510 wide and 193 high.
+        Dim ChartWidth As Integer = CInt(e.PageBounds.Width / 2) - 40
         Dim ChartHeight As Integer = CInt(e.PageBounds.Height / 3) - 90
-        Dim Cbounds As New Rectangle(e.MarginBounds.X, TopMargin + 20, e.MarginBounds.Width, e.MarginBounds.Height)
+        Dim TitleBounds As New Rectangle(e.MarginBounds.X, TopMargin + 20, e.MarginBounds.Width, e.MarginBounds.Height)
         Dim stream As New MemoryStream
-        ' The chart is rendered to PNG at its on-screen size and then scaled into Conv when drawn.
+        ' The chart is rendered to PNG at its on-screen size and then scaled into Chart1Bounds when
+        ' drawn.
         Chart1.SaveImage(stream, Imaging.ImageFormat.Png)
         Dim ImageFromStream As New Bitmap(stream)
-        Dim Conv As New Rectangle(50, TopMargin + 20, Top, ChartHeight)
+        Dim Chart1Bounds As New Rectangle(50, TopMargin + 20, ChartWidth, ChartHeight)
         Dim MyFont As New Font("Times New Roman", 16)
         Dim Text As String = String.Empty
         If Chart1.Titles.Count > 0 Then
             Text = Chart1.Titles.Item(0).Text
         End If
         Dim Strsize As SizeF = e.Graphics.MeasureString(Text, MyFont)
-        Cbounds.Height = CInt(Strsize.Height)
+        TitleBounds.Height = CInt(Strsize.Height)
         Dim stf As New StringFormat()
         stf.Alignment = StringAlignment.Center
         ' The first chart's title is centred across the margin width, 20 below the tables, with
-        ' Cbounds cut to the text height; both charts start under it.
-        Conv.Y = Cbounds.Bottom
+        ' TitleBounds cut to the text height; both charts start under it.
+        Chart1Bounds.Y = TitleBounds.Bottom
         ' Charts that would pass the bottom margin go to the next page, after the tables.
-        If Conv.Bottom >= e.MarginBounds.Bottom Then
+        If Chart1Bounds.Bottom >= e.MarginBounds.Bottom Then
             ImageFromStream.Dispose() : stream.Dispose()
             DrawFooter(e, RowsPerPage)
             PageNo += 1 : e.HasMorePages = True
             Return
         End If
-        e.Graphics.DrawString(Text, MyFont, Brushes.Black, Cbounds, stf)
+        e.Graphics.DrawString(Text, MyFont, Brushes.Black, TitleBounds, stf)
 
-        Dim newPos As New Rectangle(e.MarginBounds.X, Cbounds.Bottom, Chart1.Size.Width, Chart1.Size.Height)
-        Dim PcentageWidth As Single = 1
-        Dim PcentageHeight As Single = 1
-        Dim mult As Single = Math.Min(PcentageWidth, PcentageHeight)
-        newPos.Width = newPos.Width * mult
-        newPos.Height = newPos.Height * mult
-        e.Graphics.DrawImage(ImageFromStream, Conv)
+        e.Graphics.DrawImage(ImageFromStream, Chart1Bounds)
         Dim stream2 As New MemoryStream
         Chart2.SaveImage(stream2, Imaging.ImageFormat.Png)
         Dim ImageFromStream2 As New Bitmap(stream2)
         ' The second chart starts 40 past the first chart's width, at x 550 for a 1100-wide page.
-        Dim Conv2 As New Rectangle(Top + 40, Cbounds.Bottom, Top, ChartHeight)
-        Dim newPos2 As New Rectangle(Top + 40, Cbounds.Bottom, Top, ChartHeight)
-        newPos2.Width = newPos2.Width * mult
-        newPos2.Height = newPos2.Height * mult
-        e.Graphics.DrawImage(ImageFromStream2, Conv2)
+        Dim Chart2Bounds As New Rectangle(ChartWidth + 40, TitleBounds.Bottom, ChartWidth, ChartHeight)
+        e.Graphics.DrawImage(ImageFromStream2, Chart2Bounds)
         ImageFromStream.Dispose() : ImageFromStream2.Dispose()
         stream.Dispose() : stream2.Dispose()
         ' With no rows counted on page 1 the footer is skipped, since RowsPerPage would be its
@@ -350,7 +340,7 @@ Public Class PrintDGV
         e.Graphics.DrawString(PrintTitle, New Font(dgv.Font, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Top - e.Graphics.MeasureString(PrintTitle, New Font(dgv.Font, FontStyle.Bold), e.MarginBounds.Width).Height - 13)
         Dim s As String
         s = Now.ToLongDateString + " " + Now.ToShortTimeString
-        e.Graphics.DrawString(s, New Font(dgv.Font, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left + (e.MarginBounds.Width - e.Graphics.MeasureString(s, New Font(dgv.Font, FontStyle.Bold), e.MarginBounds.Width).Width), e.MarginBounds.Top - e.Graphics.MeasureString(PrintTitle, New Font(New Font(dgv.Font, FontStyle.Bold), FontStyle.Bold), e.MarginBounds.Width).Height - 13)
+        e.Graphics.DrawString(s, New Font(dgv.Font, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left + (e.MarginBounds.Width - e.Graphics.MeasureString(s, New Font(dgv.Font, FontStyle.Bold), e.MarginBounds.Width).Width), e.MarginBounds.Top - e.Graphics.MeasureString(PrintTitle, New Font(dgv.Font, FontStyle.Bold), e.MarginBounds.Width).Height - 13)
     End Sub
     Private Shared Sub DrawFooter(ByVal e As PrintPageEventArgs, ByVal RowsPerPage As Integer)
         Dim PageCount As Integer
