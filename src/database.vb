@@ -297,7 +297,7 @@ Module database
             dv2.Rows(3).HeaderCell.Value = "Range"
             If DS.Tables(0).Rows.Count > 0 Then
                 For i As Int32 = 0 To DS.Tables(0).Rows.Count - 1
-                    Dim arr(setday) As Object
+                    Dim rowValues(setday) As Object
                     For j As Int32 = 0 To setday
                         ' Day columns map to shift1..shift(setMaxDate). Stored 'none' (unused day)
                         ' is shown as 0.
@@ -305,9 +305,9 @@ Module database
                         If ns = "none" Then
                             ns = "0"
                         End If
-                        arr(j) = ns
+                        rowValues(j) = ns
                     Next
-                    .Rows.Add(arr)
+                    .Rows.Add(rowValues)
                     .Rows(i).HeaderCell.Value = "Shift " & i + 1
                     ' The record id is kept in Tag for SaveData's WHERE clause.
                     .Rows(i).Tag = DS.Tables(0).Rows(i).Item("id").ToString
