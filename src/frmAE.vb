@@ -1233,11 +1233,10 @@ Public Class frmAE
     End Sub
 
     ''' <summary>
-    ''' Same rule as the earlier handlers, with the call written through modLang. txt27 is only
-    ''' enabled when setMaxDate is 27 or more.
+    ''' Same rule as the earlier handlers. txt27 is only enabled when setMaxDate is 27 or more.
     ''' </summary>
     Private Sub txt27_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txt27.KeyPress
-        e.Handled = modLang.ValiderTxt(txt27, e)
+        e.Handled = ValiderTxt(txt27, e)
     End Sub
 
     ''' <summary>
@@ -1245,21 +1244,21 @@ Public Class frmAE
     ''' runs.
     ''' </summary>
     Private Sub txt28_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txt28.KeyPress
-        e.Handled = modLang.ValiderTxt(txt28, e)
+        e.Handled = ValiderTxt(txt28, e)
     End Sub
 
     ''' <summary>
     ''' txt29 is only enabled when setMaxDate is 29 or more, so with 28 this handler never runs.
     ''' </summary>
     Private Sub txt29_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txt29.KeyPress
-        e.Handled = modLang.ValiderTxt(txt29, e)
+        e.Handled = ValiderTxt(txt29, e)
     End Sub
 
     ''' <summary>
     ''' txt30 is only enabled when setMaxDate is 30 or 31.
     ''' </summary>
     Private Sub txt30_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txt30.KeyPress
-        e.Handled = modLang.ValiderTxt(txt30, e)
+        e.Handled = ValiderTxt(txt30, e)
     End Sub
 
     ''' <summary>
@@ -1267,7 +1266,7 @@ Public Class frmAE
     ''' handler sees a key.
     ''' </summary>
     Private Sub txt31_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txt31.KeyPress
-        e.Handled = modLang.ValiderTxt(txt31, e)
+        e.Handled = ValiderTxt(txt31, e)
     End Sub
 
 End Class
