@@ -30,7 +30,6 @@ Public Class PrintDGV
     Private Shared RowHead_x As Integer = 30
     Private Shared RowHead_width As Integer = 30
     Private Shared RowHead_height As Short = 0
-    Private Shared SelectedColumns2 As New List(Of String)
     Private Shared AvailableColumns2 As New List(Of String)
     Public Shared dg2 As DataGridView
     Private Shared Chart1 As Chart
