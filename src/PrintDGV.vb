@@ -21,7 +21,7 @@ Public Class PrintDGV
     Private Shared CellComboBox As ComboBox
     Private Shared TotalWidth, RowPos, RowPos2 As Short
     Private Shared NewPage As Boolean
-    Private Shared PageNo As Short
+    Private Shared PageNo, PageTotal As Short
     Private Shared ColumnLefts As New ArrayList
     Private Shared ColumnWidths As New ArrayList
     Private Shared ColumnTypes As New ArrayList
@@ -75,6 +75,11 @@ Public Class PrintDGV
         End If
         PTS.Items.Add(PDB)
         PPVw.ShowIcon = False
+        ' A run that shows nothing lays the report out once; the page it ends on is the total that
+        ' every footer gives.
+        PrintDoc.PrintController = New PreviewPrintController
+        PrintDoc.Print()
+        PageTotal = PageNo
         Dim Result As DialogResult = PPVw.ShowDialog
         ' Disposing the closed dialog frees the Select Printer button for the next one.
         PPVw.Dispose()
@@ -163,7 +168,7 @@ Public Class PrintDGV
             ' A row is drawn only if it fits entirely above the bottom margin; otherwise the
             ' footer is drawn and the same row starts the next page.
             If TopMargin + CellHeight >= e.MarginBounds.Height + e.MarginBounds.Top Then
-                DrawFooter(e, RowsPerPage)
+                DrawFooter(e)
                 NewPage = True
                 PageNo += 1 : e.HasMorePages = True
                 Return
@@ -212,8 +217,7 @@ Public Class PrintDGV
             Next
             TopMargin += CellHeight
             RowPos += 1
-            ' Only rows drawn on page 1 are counted, and DrawFooter divides the total row count by
-            ' this figure.
+            ' Only rows drawn on page 1 are counted; with none, the report's last page has no footer.
             If PageNo = 1 Then RowsPerPage += 1
         End While
 
@@ -231,7 +235,7 @@ Public Class PrintDGV
 
             CellHeight = CShort(GridRow.Height)
             If TopMargin + CellHeight >= e.MarginBounds.Height + e.MarginBounds.Top Then
-                DrawFooter(e, RowsPerPage)
+                DrawFooter(e)
                 NewPage = True
                 PageNo += 1 : e.HasMorePages = True
                 Return
@@ -308,7 +312,7 @@ Public Class PrintDGV
         ' Charts that would pass the bottom margin go to the next page, after the tables.
         If Chart1Bounds.Bottom >= e.MarginBounds.Bottom Then
             ImageFromStream.Dispose() : stream.Dispose()
-            DrawFooter(e, RowsPerPage)
+            DrawFooter(e)
             PageNo += 1 : e.HasMorePages = True
             Return
         End If
@@ -323,12 +327,12 @@ Public Class PrintDGV
         e.Graphics.DrawImage(ImageFromStream2, Chart2Bounds)
         ImageFromStream.Dispose() : ImageFromStream2.Dispose()
         stream.Dispose() : stream2.Dispose()
-        ' With no rows counted on page 1 the footer is skipped, since RowsPerPage would be its
-        ' divisor, and HasMorePages keeps its default of False.
+        ' With no rows counted on page 1 the footer is skipped, and HasMorePages keeps its default
+        ' of False.
         If RowsPerPage = 0 Then Exit Sub
 
 
-        DrawFooter(e, RowsPerPage)
+        DrawFooter(e)
         e.HasMorePages = False
     End Sub
     ''' <summary>
@@ -341,24 +345,9 @@ Public Class PrintDGV
         s = Now.ToLongDateString + " " + Now.ToShortTimeString
         e.Graphics.DrawString(s, New Font(dgv.Font, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left + (e.MarginBounds.Width - e.Graphics.MeasureString(s, New Font(dgv.Font, FontStyle.Bold), e.MarginBounds.Width).Width), e.MarginBounds.Top - e.Graphics.MeasureString(PrintTitle, New Font(dgv.Font, FontStyle.Bold), e.MarginBounds.Width).Height - 13)
     End Sub
-    Private Shared Sub DrawFooter(ByVal e As PrintPageEventArgs, ByVal RowsPerPage As Integer)
-        Dim PageCount As Integer
-        If PrintAllRows Then
-            ' With the new-row placeholder last, Count 26 gives a PageCount of 25. A grid with no
-            ' rows has no last row to look at, and one with only the placeholder would count no
-            ' row: a month with no shifts or one prints one page.
-            If dgv.Rows.Count <= 1 Then
-                PageCount = 1
-            ElseIf dgv.Rows(dgv.Rows.Count - 1).IsNewRow Then
-                PageCount = dgv.Rows.Count - 1
-            Else
-                PageCount = dgv.Rows.Count
-            End If
-        Else
-            PageCount = dgv.SelectedRows.Count
-        End If
-        ' Example: 24 counted rows with 10 on page 1 gives "1 of 3".
-        Dim PageNum As String = PageNo.ToString + " of " + Math.Ceiling(PageCount / RowsPerPage).ToString
+    Private Shared Sub DrawFooter(ByVal e As PrintPageEventArgs)
+        ' Example: page 1 of a report laid out on 3 pages gives "1 of 3".
+        Dim PageNum As String = PageNo.ToString + " of " + PageTotal.ToString
         ' The page number is centred 31 below the bottom margin.
         e.Graphics.DrawString(PageNum, dgv.Font, Brushes.Black, e.MarginBounds.Left + (e.MarginBounds.Width - e.Graphics.MeasureString(PageNum, dgv.Font, e.MarginBounds.Width).Width) / 2, e.MarginBounds.Top + e.MarginBounds.Height + 31)
     End Sub

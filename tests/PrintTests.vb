@@ -74,17 +74,28 @@ Public Class PrintTests
         For i As Integer = 1 To 7
             AddShift(2015, 4, "3", "4", "5")
         Next
+        For i As Integer = 1 To 28
+            AddShift(2015, 5, "3", "4", "5")
+        Next
         Dim main As Form1 = StartMain()
         ' March breaks inside the summary rows: the next page holds a header, the other three rows
         ' and the charts.
         Dim pages As PreviewPageInfo() = PreviewPages(main)
         Assert.Equal({1 + 24 + 1 + 1, 1 + 3}, pages.Select(Function(p) RowHeaders(p.Image)))
         Assert.True(Blue(pages(1).Image, 0) AndAlso Blue(pages(1).Image, pages(1).Image.Width \ 2))
+        Dim march As PreviewPageInfo() = pages
         ' April's tables fill most of the page, and the charts go to the next one.
         main.cboMonth.SelectedIndex = 3
         pages = PreviewPages(main)
         Assert.Equal({1 + 7 + 1 + 4, 0}, pages.Select(Function(p) RowHeaders(p.Image)))
         Assert.True(Blue(pages(1).Image, 0) AndAlso Blue(pages(1).Image, pages(1).Image.Width \ 2))
+        ' May's 28 shifts fill page 1 and its charts fit on page 2, so its footers, below the
+        ' bottom margin, read as March's: "1 of 2" and "2 of 2".
+        main.cboMonth.SelectedIndex = 4
+        pages = PreviewPages(main)
+        Dim footer = Function(page As Bitmap) Enumerable.Range(751, 99).SelectMany(Function(y) Enumerable.Range(0, page.Width).Select(Function(x) page.GetPixel(x, y)))
+        Assert.Equal(2, pages.Length)
+        Assert.True(pages.Zip(march, Function(a, b) footer(a.Image).SequenceEqual(footer(b.Image))).All(Function(same) same))
     End Sub
 
     <Fact>
